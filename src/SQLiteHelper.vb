@@ -13,7 +13,7 @@ Public Class SQLiteHelper
     ''' Resolved once, when the class is first used, from whatever directory is current at that
     ''' moment. Later changes to the current directory do not move the file.
     ''' </summary>
-    Private Shared dataSouce As String = "data source = " & IO.Directory.GetCurrentDirectory & "\zxcm.db"
+    Private Shared dataSouce As String = "data source = " & IO.Directory.GetCurrentDirectory & "/zxcm.db"
 #Region "  基本方法"
 
 #Region "ExecuteNonQuery"
