@@ -49,12 +49,11 @@ Public Class SplitTests
     End Sub
 
     <Fact>
-    Sub NoRowsNoSplit()
+    Sub ASheetWithNoRowsIsNotSplit()
+        Dim sheet = Ui.Workbook(".xls")
         Ui.Run(
             Sub(ui)
-                ui.Click("BarButtonItem4")
-                Assert.Empty(ui.Messages)
-                ui.Part(Of Button)("BarButtonItem4").Enabled = True
+                ui.Import(sheet)
                 ui.Click("BarButtonItem4")
                 Assert.Equal({"没有数据可拆箱！"}, ui.Messages)
             End Sub)
