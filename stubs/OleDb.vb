@@ -13,7 +13,7 @@ Namespace OleDb
     End Class
 
     Public Class OleDbConnection
-        Public ReadOnly ConnectionString As String
+        Private ReadOnly ConnectionString As String
         Public State As ConnectionState = ConnectionState.Closed
         Friend Workbook As IWorkbook
 

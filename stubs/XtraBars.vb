@@ -9,11 +9,6 @@ Namespace DevExpress.XtraBars
 
     Public Class ItemClickEventArgs
         Inherits EventArgs
-        Public ReadOnly Item As BarItem
-
-        Public Sub New(item As BarItem)
-            Me.Item = item
-        End Sub
     End Class
 
     ''' <summary>
@@ -40,7 +35,7 @@ Namespace DevExpress.XtraBars
 
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
-            RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me))
+            RaiseEvent ItemClick(Me, New ItemClickEventArgs)
         End Sub
     End Class
 
