@@ -228,9 +228,9 @@ Public Class SQLiteHelper
 #Region "ExecuteReader"
 
     ''' <summary>
-    ''' The connection opened here is not disposed by this method. It closes only when the caller
-    ''' closes or disposes the returned reader, through CommandBehavior.CloseConnection. No
-    ''' transaction is used.
+    ''' The connection opened here is closed by this method only when the command fails. Otherwise
+    ''' it closes when the caller closes or disposes the returned reader, through
+    ''' CommandBehavior.CloseConnection. No transaction is used.
     ''' </summary>
     Public Shared Function ExecuteReader(connectionString As String, cmd As SQLiteCommand) As DbDataReader
         Dim rdr As DbDataReader = Nothing
@@ -242,6 +242,7 @@ Public Class SQLiteHelper
         Try
             rdr = cmd.ExecuteReader(CommandBehavior.CloseConnection)
         Catch ex As Exception
+            connection.Close()
             Throw ex
         End Try
         Return rdr
@@ -259,6 +260,7 @@ Public Class SQLiteHelper
         Try
             rdr = cmd.ExecuteReader(CommandBehavior.CloseConnection)
         Catch ex As Exception
+            connection.Close()
             Throw ex
         End Try
         Return rdr
@@ -277,6 +279,7 @@ Public Class SQLiteHelper
         Try
             rdr = cmd.ExecuteReader(CommandBehavior.CloseConnection)
         Catch ex As Exception
+            connection.Close()
             Throw ex
         End Try
         Return rdr
@@ -408,9 +411,9 @@ Public Class SQLiteHelper
 #Region "数据查询"
     Public Shared Function SelectPaging(connString As String, tableName As String, strColumns As String, strWhere As String, strOrder As String, pageSize As Integer, currentIndex As Integer, ByRef recordOut As Integer) As DataTable
         Dim dt As New DataTable
-        ' recordOut is the row count of the whole table, and strWhere is not applied to it. The
-        ' count runs on its own connection before the page query.
-        recordOut = Convert.ToInt32(SQLiteHelper.ExecuteScalar(connString, "select count(*) from " & tableName, CommandType.Text))
+        ' recordOut is the count of the rows strWhere selects. The count runs on its own connection
+        ' before the page query.
+        recordOut = Convert.ToInt32(SQLiteHelper.ExecuteScalar(connString, "select count(*) from " & tableName & " where " & strWhere, CommandType.Text))
         ' Every part is inserted as SQL text, and "where" and "order by" are always written, so
         ' strWhere and strOrder must each hold a complete, non-empty expression.
         Dim strSQL = ("select {0} from {1} where {2} order by {3} limit {4} offset {5} ")
@@ -525,7 +528,6 @@ L0:
             If cnn.State <> ConnectionState.Open Then
                 cnn.Open()
             End If
-            tempCommand.ExecuteNonQuery()
             dataAdapter.Fill(dsTemp)
 
             DBOperate = dsTemp.Tables("TEMP")

@@ -16,7 +16,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub SelectPagingReturnsThePageAndCountsTheWholeTable()
+    Sub SelectPagingReturnsThePageAndCountsTheRowsTheConditionSelects()
         Dim connection = "data source=" & IO.Path.Combine(Ui.Folder, "paging.db")
         SQLiteHelper.ExecuteNonQuery(connection, "create table t(n integer)", CommandType.Text)
         For n = 1 To 5
@@ -25,6 +25,15 @@ Public Class StartTests
         Dim total As Integer
         Dim page = SQLiteHelper.SelectPaging(connection, "t", "n", "n > 1", "n desc", 2, 2, total)
         Assert.Equal({3L, 2L}, page.Rows.Cast(Of DataRow).Select(Function(row) row("n")))
-        Assert.Equal(5, total)
+        Assert.Equal(4, total)
+    End Sub
+
+    <Fact>
+    Sub DBOperateRunsAStatementOutsideTheKeywordListOnce()
+        Dim data As New SQLiteHelper
+        data.DBConnection()
+        data.DBOperate("replace into Dismantle(Client) values('once')")
+        Assert.Equal(1L, SQLiteHelper.ExecuteScalar("select count(*) from Dismantle where Client = 'once'"))
+        data.DBOperate("delete from Dismantle")
     End Sub
 End Class
