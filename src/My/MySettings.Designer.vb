@@ -58,4 +58,3 @@ Namespace My
         End Property
     End Module
 End Namespace
-
