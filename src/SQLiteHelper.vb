@@ -13,7 +13,7 @@ Public Class SQLiteHelper
     ''' Resolved once, when the class is first used, from whatever directory is current at that
     ''' moment. Later changes to the current directory do not move the file.
     ''' </summary>
-    Private Shared dataSouce As String = "data source = " & IO.Directory.GetCurrentDirectory & "/zxcm.db"
+    Private Shared dataSource As String = "data source = " & IO.Directory.GetCurrentDirectory & "/zxcm.db"
 #Region "  基本方法"
 
 #Region "ExecuteNonQuery"
@@ -90,7 +90,7 @@ Public Class SQLiteHelper
     Public Shared Function ExecuteNonQuery(commandText As String, ParamArray cmdParms As SQLiteParameter()) As Integer
         Dim val As Integer = 0
         Dim cmd As New SQLiteCommand()
-        Using connection As New SQLiteConnection(dataSouce)
+        Using connection As New SQLiteConnection(dataSource)
             Dim trans As SQLiteTransaction = Nothing
             Call PrepareCommand(cmd, connection, trans, True, CommandType.Text, commandText, cmdParms)
 
@@ -108,7 +108,7 @@ Public Class SQLiteHelper
     Public Shared Function ExecuteNonQuery(commandText As String) As Integer
         Dim val As Integer = 0
         Dim cmd As New SQLiteCommand()
-        Using connection As New SQLiteConnection(dataSouce)
+        Using connection As New SQLiteConnection(dataSource)
             Dim trans As SQLiteTransaction = Nothing
             Call PrepareCommand(cmd, connection, trans, True, CommandType.Text, commandText, Nothing)
 
@@ -170,7 +170,7 @@ Public Class SQLiteHelper
         If commandText = "" Then Throw New ArgumentNullException("commandText")
 
         Dim cmd As New SQLiteCommand()
-        Using connection As New SQLiteConnection(dataSouce)
+        Using connection As New SQLiteConnection(dataSource)
             Dim trans As SQLiteTransaction = Nothing
             Call PrepareCommand(cmd, connection, trans, True, CommandType.Text, commandText)
             Try
@@ -209,7 +209,7 @@ Public Class SQLiteHelper
         If commandText = "" Then Throw New ArgumentNullException("commandText")
 
         Dim cmd As New SQLiteCommand()
-        Using connection As New SQLiteConnection(dataSouce)
+        Using connection As New SQLiteConnection(dataSource)
             Dim trans As SQLiteTransaction = Nothing
             Call PrepareCommand(cmd, connection, trans, True, commandType, commandText, cmdParms)
             Try
@@ -341,7 +341,7 @@ Public Class SQLiteHelper
 
         Dim ds = New DataSet()
         Dim connection As New SQLiteConnection
-        connection.ConnectionString = connectionString.ToString
+        connection.ConnectionString = connectionString
 
         Dim cmd = New SQLiteCommand()
         Dim trans As SQLiteTransaction = Nothing
@@ -362,7 +362,7 @@ Public Class SQLiteHelper
     Public Shared Function ExecuteDataSet(commandText As String) As DataSet
         Dim ds = New DataSet()
         Dim connection As New SQLiteConnection
-        connection.ConnectionString = dataSouce
+        connection.ConnectionString = dataSource
         Dim cmd = New SQLiteCommand()
         Dim trans As SQLiteTransaction = Nothing
         Call PrepareCommand(cmd, connection, trans, False, CommandType.Text, commandText)
@@ -475,7 +475,7 @@ Public Class SQLiteHelper
     Public Sub DBConnection()
         On Error GoTo L0
         Failed = False 'True表示连接已经失败
-        strConnection = dataSouce
+        strConnection = dataSource
         With cnn
             If .State = ConnectionState.Closed Then
                 .ConnectionString = strConnection
@@ -498,7 +498,7 @@ L0:
     ''' </summary>
     Function DBOperate(ByVal SQLString As String) As DataTable
         Try
-            If dataSouce = "" Then Throw New ArgumentNullException("connectionString")
+            If dataSource = "" Then Throw New ArgumentNullException("connectionString")
             Dim tempCommand As New SQLiteCommand(SQLString, cnn)
             tempCommand.CommandType = CommandType.Text
             Dim strTemp() As String
