@@ -34,9 +34,8 @@ Public Class form1
     End Sub
 #Region "退出"
     Private Sub BarButtonItem2_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
-        Dim Data As New DataTable
         ' Drops the working results before the process ends.
-        Data = DevExpressData.DBOperate("delete from Dismantle")
+        DevExpressData.DBOperate("delete from Dismantle")
         End
     End Sub
 #End Region
@@ -48,7 +47,6 @@ Public Class form1
     Sub Residue(ByVal row As Integer)
 
         Dim arr(16) As Decimal
-        Dim Data As New DataTable
         k = 0
         For i As Integer = 4 To 19
             If Not Trim(OldCMData.Rows(row).Item(i).ToString) = "" And Not Trim(OldCMData.Rows(row).Item(i).ToString) = "0" Then
@@ -71,10 +69,7 @@ Public Class form1
     ''' it returns False and the caller repeats with the leftovers.
     ''' </summary>
     Function Residue2(ByVal row As Integer, ByVal sk As Integer) As Boolean
-        Dim arr(16) As Decimal
         Dim margin As Integer
-        Dim Data As New DataTable
-        Dim Remainder As New DataTable
         Dim dr As DataRow
         For i As Integer = 4 To 19
             dr = FeatureCodeData.NewRow()
@@ -82,7 +77,7 @@ Public Class form1
             dr.Item("Category") = OldCMData.Rows(row).Item(1).ToString
             dr.Item("Sample") = OldCMData.Rows(row).Item(2).ToString
             dr.Item("Modify") = OldCMData.Rows(row).Item(3).ToString
-            dr.Item("Size") = OldCMData.Columns(i).ColumnName.ToString
+            dr.Item("Size") = OldCMData.Columns(i).ColumnName
             dr.Item("Feature") = Val(OldCMData.Rows(row).Item(i).ToString)
             ' Val turns blank cells into 0, so blank sizes get no pairs.
             dr.Item("devann") = Int(Val(OldCMData.Rows(row).Item(i).ToString) / OldCMData.Rows(row).Item(21).ToString)
@@ -146,7 +141,7 @@ Public Class form1
 
             Next
 
-            Data = DevExpressData.DBOperate("insert Into Dismantle(Client,Category,Sample,Modify,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Original,Remark)values('" & SqlValue(OldCMData.Rows(row).Item(0).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(1).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(2).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(3).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(4).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(5).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(6).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(7).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(8).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(9).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(10).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(11).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(12).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(13).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(14).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(15).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(16).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(17).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(18).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(19).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(20).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(23).ToString) & "') ")
+            DevExpressData.DBOperate("insert Into Dismantle(Client,Category,Sample,Modify,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Original,Remark)values('" & SqlValue(OldCMData.Rows(row).Item(0).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(1).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(2).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(3).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(4).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(5).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(6).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(7).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(8).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(9).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(10).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(11).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(12).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(13).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(14).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(15).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(16).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(17).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(18).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(19).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(20).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(23).ToString) & "') ")
             loadGridView2()
 
         End If
@@ -173,7 +168,6 @@ Public Class form1
     ''' Dismantle row per group. It then empties FeatureCode and FeatureCodeData for the next call.
     ''' </summary>
     Sub loadGridView2()
-        Dim Data As New DataTable
         For i As Integer = 0 To FeatureCodeData.Rows.Count - 1
 
             Dim strsql As New StringBuilder
@@ -193,13 +187,13 @@ Public Class form1
             strsql.Append("'" + SqlValue(FeatureCodeData.Rows(i).Item("Number").ToString) + "',")
             strsql.Append("'" + SqlValue(FeatureCodeData.Rows(i).Item("Pieces").ToString) + "',")
             strsql.Append("'" + SqlValue(FeatureCodeData.Rows(i).Item("Remark").ToString) + "')")
-            Data = DevExpressData.DBOperate(strsql.ToString)
+            DevExpressData.DBOperate(strsql.ToString)
 
         Next
         ' The insert has no column list, so Dismantle's columns must come in this select's order.
         ' Only sizes named 'M33' to 'M48' are summed, and Size comes from the spreadsheet header.
-        Data = DevExpressData.DBOperate("insert Into Dismantle SELECT Client,Category,Sample,Modify,Original,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Remark from (select Client,Category,Sample,Modify,Original,sum((case size when 'M33' then devann end)) as M33,sum((case size when 'M34' then devann end))as M34,sum((case size when 'M35' then devann end))as M35,sum((case size when 'M36' then devann end))as M36,sum((case size when 'M37' then devann end))as M37,sum((case size when 'M38' then devann end))as M38,sum((case size when 'M39' then devann end))as M39,sum((case size when 'M40' then devann end))as M40,sum((case size when 'M41' then devann end))as M41,sum((case size when 'M42' then devann end))as M42,sum((case size when 'M43' then devann end))as M43,sum((case size when 'M44' then devann end))as M44,sum((case size when 'M45' then devann end))as M45,sum((case size when 'M46' then devann end))as M46,sum((case size when 'M47' then devann end))as M47,sum((case size when 'M48' then devann end))as M48,number,Remark from FeatureCode group by Client, Category, Sample, Modify,Number,Original,Remark)a ")
-        Data = DevExpressData.DBOperate("delete from FeatureCode")
+        DevExpressData.DBOperate("insert Into Dismantle SELECT Client,Category,Sample,Modify,Original,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Remark from (select Client,Category,Sample,Modify,Original,sum((case size when 'M33' then devann end)) as M33,sum((case size when 'M34' then devann end))as M34,sum((case size when 'M35' then devann end))as M35,sum((case size when 'M36' then devann end))as M36,sum((case size when 'M37' then devann end))as M37,sum((case size when 'M38' then devann end))as M38,sum((case size when 'M39' then devann end))as M39,sum((case size when 'M40' then devann end))as M40,sum((case size when 'M41' then devann end))as M41,sum((case size when 'M42' then devann end))as M42,sum((case size when 'M43' then devann end))as M43,sum((case size when 'M44' then devann end))as M44,sum((case size when 'M45' then devann end))as M45,sum((case size when 'M46' then devann end))as M46,sum((case size when 'M47' then devann end))as M47,sum((case size when 'M48' then devann end))as M48,number,Remark from FeatureCode group by Client, Category, Sample, Modify,Number,Original,Remark)a ")
+        DevExpressData.DBOperate("delete from FeatureCode")
         FeatureCodeData.Rows.Clear()
     End Sub
 
@@ -221,11 +215,9 @@ Public Class form1
 #End Region
 #Region "加载Excel中的数据到GridControl中"
     Private Sub BarButtonItem3_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
-        Dim excelOptions As New XlsExportOptions
-        Dim data As New DataTable
         ' Removes the previous file's results so the new split starts from empty tables.
-        data = DevExpressData.DBOperate("delete from Dismantle")
-        data = DevExpressData.DBOperate("delete from FeatureCode")
+        DevExpressData.DBOperate("delete from Dismantle")
+        DevExpressData.DBOperate("delete from FeatureCode")
         FeatureCodeData.Rows.Clear()
         gridControl.DataSource = Nothing
         gridControl1.DataSource = Nothing
@@ -303,8 +295,7 @@ Public Class form1
 #End Region
 #Region "程序关闭"
     Private Sub form1_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Dim Data As New DataTable
-        Data = DevExpressData.DBOperate("delete from Dismantle")
+        DevExpressData.DBOperate("delete from Dismantle")
     End Sub
 #End Region
 #Region "进度条"
@@ -352,7 +343,6 @@ Public Class form1
 
         Dim BgWorker As BackgroundWorker = CType(sender, BackgroundWorker)
         FeatureCodeData.Rows.Clear()
-        Dim Data As New DataTable
         Dim rowMax = OldCMData.Rows.Count
 
         Try
@@ -378,7 +368,7 @@ Public Class form1
                 ' column 21.
                 If k = Int(OldCMData.Rows(i).Item(20).ToString) Then
 
-                    Data = DevExpressData.DBOperate("insert Into Dismantle(Client,Category,Sample,Modify,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Original,Remark)values('" & SqlValue(OldCMData.Rows(i).Item(0).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(1).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(2).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(3).ToString) & "','" & IIf(OldCMData.Rows(i).Item(4).ToString Is "", 0, Val(OldCMData.Rows(i).Item(4).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(5).ToString Is "", 0, Val(OldCMData.Rows(i).Item(5).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(6).ToString Is "", 0, Val(OldCMData.Rows(i).Item(6).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(7).ToString Is "", 0, Val(OldCMData.Rows(i).Item(7).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(8).ToString Is "", 0, Val(OldCMData.Rows(i).Item(8).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(9).ToString Is "", 0, Val(OldCMData.Rows(i).Item(9).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(10).ToString Is "", 0, Val(OldCMData.Rows(i).Item(10).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(11).ToString Is "", 0, Val(OldCMData.Rows(i).Item(11).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(12).ToString Is "", 0, Val(OldCMData.Rows(i).Item(12).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(13).ToString Is "", 0, Val(OldCMData.Rows(i).Item(13).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(14).ToString Is "", 0, Val(OldCMData.Rows(i).Item(14).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(15).ToString Is "", 0, Val(OldCMData.Rows(i).Item(15).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(16).ToString Is "", 0, Val(OldCMData.Rows(i).Item(16).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(17).ToString Is "", 0, Val(OldCMData.Rows(i).Item(17).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(18).ToString Is "", 0, Val(OldCMData.Rows(i).Item(18).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(19).ToString Is "", 0, Val(OldCMData.Rows(i).Item(19).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(20).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(23).ToString) & "') ")
+                    DevExpressData.DBOperate("insert Into Dismantle(Client,Category,Sample,Modify,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Original,Remark)values('" & SqlValue(OldCMData.Rows(i).Item(0).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(1).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(2).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(3).ToString) & "','" & IIf(OldCMData.Rows(i).Item(4).ToString Is "", 0, Val(OldCMData.Rows(i).Item(4).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(5).ToString Is "", 0, Val(OldCMData.Rows(i).Item(5).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(6).ToString Is "", 0, Val(OldCMData.Rows(i).Item(6).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(7).ToString Is "", 0, Val(OldCMData.Rows(i).Item(7).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(8).ToString Is "", 0, Val(OldCMData.Rows(i).Item(8).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(9).ToString Is "", 0, Val(OldCMData.Rows(i).Item(9).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(10).ToString Is "", 0, Val(OldCMData.Rows(i).Item(10).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(11).ToString Is "", 0, Val(OldCMData.Rows(i).Item(11).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(12).ToString Is "", 0, Val(OldCMData.Rows(i).Item(12).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(13).ToString Is "", 0, Val(OldCMData.Rows(i).Item(13).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(14).ToString Is "", 0, Val(OldCMData.Rows(i).Item(14).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(15).ToString Is "", 0, Val(OldCMData.Rows(i).Item(15).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(16).ToString Is "", 0, Val(OldCMData.Rows(i).Item(16).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(17).ToString Is "", 0, Val(OldCMData.Rows(i).Item(17).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(18).ToString Is "", 0, Val(OldCMData.Rows(i).Item(18).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(19).ToString Is "", 0, Val(OldCMData.Rows(i).Item(19).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(20).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(23).ToString) & "') ")
                     loadGridView2()
                 End If
                 ' Integer percent, so 3 rows report 33, 67 and 100.
@@ -423,9 +413,8 @@ Public Class form1
         FeatureCodeData.Columns.Add("Remark")
         FeatureCodeData.Columns.Add("DecimalValue", Type.GetType("System.Decimal"))
 
-        Dim Data As New DataTable
-        Data = DevExpressData.DBOperate("delete from Dismantle")
-        Data = DevExpressData.DBOperate("delete from FeatureCode")
+        DevExpressData.DBOperate("delete from Dismantle")
+        DevExpressData.DBOperate("delete from FeatureCode")
         FeatureCodeData.Rows.Clear()
         gridView1.OptionsBehavior.Editable = False
     End Sub
@@ -441,7 +430,7 @@ Public Class form1
         SaveFileDialog1.Filter = "xls Files(*.xls)|*.xls|xlsx Files(*.xlsx)|*.xlsx"
         SaveFileDialog1.FileName = "配码拆箱明细"
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
-        If Not SaveFileDialog1.FileName = "" And True Then
+        If Not SaveFileDialog1.FileName = "" Then
             strPath = SaveFileDialog1.FileName
             excelOptions.ExportMode = XlsExportMode.SingleFile
             excelOptions.TextExportMode = TextExportMode.Text
