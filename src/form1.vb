@@ -10,9 +10,9 @@ Public Class form1
     ''' <summary>
     ''' Set by Residue: pairs per carton after flooring each size.
     ''' </summary>
-    Dim k As Integer
-    Dim Exportfile As String = ""
-    Dim DevExpressData As New SQLiteHelper
+    Dim flooredPairs As Integer
+    Dim ExcelFile As String = ""
+    Dim SQLiteData As New SQLiteHelper
     Dim OldCMData As New DataTable
     Dim FeatureCodeData As New DataTable
 
@@ -35,19 +35,20 @@ Public Class form1
 #Region "退出"
     Private Sub BarButtonItem2_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
         ' Drops the working results before the process ends.
-        DevExpressData.DBOperate("delete from Dismantle")
+        SQLiteData.DBOperate("delete from Dismantle")
         End
     End Sub
 #End Region
 #Region "拆箱"
     ''' <summary>
-    ''' Sums the floored per-carton pair counts of sizes 33 to 48 (columns 4 to 19) into k, given
-    ''' the carton count in column 21. When k equals column 20, the row splits evenly.
+    ''' Sums the floored per-carton pair counts of sizes 33 to 48 (columns 4 to 19) into
+    ''' flooredPairs, given the carton count in column 21. When flooredPairs equals column 20, the
+    ''' row splits evenly.
     ''' </summary>
     Sub Residue(ByVal row As Integer)
 
         Dim arr(16) As Decimal
-        k = 0
+        flooredPairs = 0
         For i As Integer = 4 To 19
             If Not Trim(OldCMData.Rows(row).Item(i).ToString) = "" And Not Trim(OldCMData.Rows(row).Item(i).ToString) = "0" Then
 
@@ -57,13 +58,13 @@ Public Class form1
         Next
 
         For i = 0 To arr.Length - 1
-            k = k + arr(i)
+            flooredPairs = flooredPairs + arr(i)
         Next
 
     End Sub
     ''' <summary>
     ''' Splits one row by largest remainders. Example: sizes 7, 13, 10 over 5 cartons of 6 give
-    ''' shares 1.4, 2.6, 2.0, floored to 1, 2, 2 (k = 5, margin 1). Size 34 has the largest
+    ''' shares 1.4, 2.6, 2.0, floored to 1, 2, 2 (5 in all, margin 1). Size 34 has the largest
     ''' fraction, so it gets 3. Standards 7, 4.33 and 5 give 4 cartons of 1/3/2, leaving 3/1/2.
     ''' Those 6 pairs fill one carton, so the function stores both parts and returns True. Otherwise
     ''' it returns False and the caller repeats with the leftovers.
@@ -81,7 +82,7 @@ Public Class form1
             dr.Item("Feature") = Val(OldCMData.Rows(row).Item(i).ToString)
             ' Val turns blank cells into 0, so blank sizes get no pairs.
             dr.Item("devann") = Int(Val(OldCMData.Rows(row).Item(i).ToString) / OldCMData.Rows(row).Item(21).ToString)
-            dr.Item("Margin") = OldCMData.Rows(row).Item(20).ToString - k
+            dr.Item("Margin") = OldCMData.Rows(row).Item(20).ToString - flooredPairs
             dr.Item("Original") = OldCMData.Rows(row).Item(20).ToString
             dr.Item("Remark") = OldCMData.Rows(row).Item(23).ToString
             ' The fraction is kept to eight decimal places and used only for the sort.
@@ -134,15 +135,15 @@ Public Class form1
             For j As Integer = 0 To FeatureCodeData.Rows.Count - 1
 
                 ' Writing leftovers back by position assumes FeatureCodeData holds only this row's
-                ' 16 sizes in column order. loadGridView2 keeps that true by clearing the table
+                ' 16 sizes in column order. SaveBatch keeps that true by clearing the table
                 ' after each batch.
                 OldCMData.Rows(row).Item(j + 4) = FeatureCodeData.Rows(j).Item("Remainder")
                 OldCMData.Rows(row).Item(21) = FeatureCodeData.Rows(j).Item("Pieces")
 
             Next
 
-            DevExpressData.DBOperate("insert Into Dismantle(Client,Category,Sample,Modify,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Original,Remark)values('" & SqlValue(OldCMData.Rows(row).Item(0).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(1).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(2).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(3).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(4).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(5).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(6).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(7).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(8).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(9).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(10).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(11).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(12).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(13).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(14).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(15).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(16).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(17).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(18).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(19).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(20).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(23).ToString) & "') ")
-            loadGridView2()
+            SQLiteData.DBOperate("insert Into Dismantle(Client,Category,Sample,Modify,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Original,Remark)values('" & SqlValue(OldCMData.Rows(row).Item(0).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(1).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(2).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(3).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(4).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(5).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(6).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(7).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(8).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(9).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(10).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(11).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(12).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(13).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(14).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(15).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(16).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(17).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(18).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(19).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(20).ToString) & "','" & SqlValue(OldCMData.Rows(row).Item(23).ToString) & "') ")
+            SaveBatch()
 
         End If
 
@@ -167,7 +168,7 @@ Public Class form1
     ''' Writes the current batch to FeatureCode and pivots its per-size devann counts into one
     ''' Dismantle row per group. It then empties FeatureCode and FeatureCodeData for the next call.
     ''' </summary>
-    Sub loadGridView2()
+    Sub SaveBatch()
         For i As Integer = 0 To FeatureCodeData.Rows.Count - 1
 
             Dim strsql As New StringBuilder
@@ -187,13 +188,13 @@ Public Class form1
             strsql.Append("'" + SqlValue(FeatureCodeData.Rows(i).Item("Number").ToString) + "',")
             strsql.Append("'" + SqlValue(FeatureCodeData.Rows(i).Item("Pieces").ToString) + "',")
             strsql.Append("'" + SqlValue(FeatureCodeData.Rows(i).Item("Remark").ToString) + "')")
-            DevExpressData.DBOperate(strsql.ToString)
+            SQLiteData.DBOperate(strsql.ToString)
 
         Next
         ' The insert has no column list, so Dismantle's columns must come in this select's order.
         ' Only sizes named 'M33' to 'M48' are summed, and Size comes from the spreadsheet header.
-        DevExpressData.DBOperate("insert Into Dismantle SELECT Client,Category,Sample,Modify,Original,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Remark from (select Client,Category,Sample,Modify,Original,sum((case size when 'M33' then devann end)) as M33,sum((case size when 'M34' then devann end))as M34,sum((case size when 'M35' then devann end))as M35,sum((case size when 'M36' then devann end))as M36,sum((case size when 'M37' then devann end))as M37,sum((case size when 'M38' then devann end))as M38,sum((case size when 'M39' then devann end))as M39,sum((case size when 'M40' then devann end))as M40,sum((case size when 'M41' then devann end))as M41,sum((case size when 'M42' then devann end))as M42,sum((case size when 'M43' then devann end))as M43,sum((case size when 'M44' then devann end))as M44,sum((case size when 'M45' then devann end))as M45,sum((case size when 'M46' then devann end))as M46,sum((case size when 'M47' then devann end))as M47,sum((case size when 'M48' then devann end))as M48,number,Remark from FeatureCode group by Client, Category, Sample, Modify,Number,Original,Remark)a ")
-        DevExpressData.DBOperate("delete from FeatureCode")
+        SQLiteData.DBOperate("insert Into Dismantle SELECT Client,Category,Sample,Modify,Original,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Remark from (select Client,Category,Sample,Modify,Original,sum((case size when 'M33' then devann end)) as M33,sum((case size when 'M34' then devann end))as M34,sum((case size when 'M35' then devann end))as M35,sum((case size when 'M36' then devann end))as M36,sum((case size when 'M37' then devann end))as M37,sum((case size when 'M38' then devann end))as M38,sum((case size when 'M39' then devann end))as M39,sum((case size when 'M40' then devann end))as M40,sum((case size when 'M41' then devann end))as M41,sum((case size when 'M42' then devann end))as M42,sum((case size when 'M43' then devann end))as M43,sum((case size when 'M44' then devann end))as M44,sum((case size when 'M45' then devann end))as M45,sum((case size when 'M46' then devann end))as M46,sum((case size when 'M47' then devann end))as M47,sum((case size when 'M48' then devann end))as M48,number,Remark from FeatureCode group by Client, Category, Sample, Modify,Number,Original,Remark)a ")
+        SQLiteData.DBOperate("delete from FeatureCode")
         FeatureCodeData.Rows.Clear()
     End Sub
 
@@ -207,20 +208,20 @@ Public Class form1
 #Region "显示配码拆箱Data"
     Private Sub ShowZXCMData()
         Dim zxcmdata As New DataTable
-        zxcmdata = DevExpressData.DBOperate("select * from Dismantle order by Client,Category,Sample,Modify,Remark,number")
-        gridControl1.DataSource = zxcmdata
-        gridView2.BestFitColumns()
+        zxcmdata = SQLiteData.DBOperate("select * from Dismantle order by Client,Category,Sample,Modify,Remark,number")
+        GridControl1.DataSource = zxcmdata
+        GridView2.BestFitColumns()
         gridControl.Refresh()
     End Sub
 #End Region
 #Region "加载Excel中的数据到GridControl中"
     Private Sub BarButtonItem3_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         ' Removes the previous file's results so the new split starts from empty tables.
-        DevExpressData.DBOperate("delete from Dismantle")
-        DevExpressData.DBOperate("delete from FeatureCode")
+        SQLiteData.DBOperate("delete from Dismantle")
+        SQLiteData.DBOperate("delete from FeatureCode")
         FeatureCodeData.Rows.Clear()
         gridControl.DataSource = Nothing
-        gridControl1.DataSource = Nothing
+        GridControl1.DataSource = Nothing
         ' Export stays off until a split finishes.
         BarButtonItem5.Enabled = False
         OpenFileDialog1.Filter = "所有文件(*.*)|*.*|Excel2003文件(*.xls)|*.xls|Excel2007文件(*.xlsx)|*.xlsx"
@@ -233,15 +234,15 @@ Public Class form1
                 MessageBox.Show("没有选择Excel文件！无法进行数据导入")
                 Return
             Else
-                Exportfile = OpenFileDialog1.FileName
-                Exportexcel(Exportfile)
+                ExcelFile = OpenFileDialog1.FileName
+                LoadExcel(ExcelFile)
                 BarButtonItem4.Enabled = True
             End If
 
 
         End If
     End Sub
-    Sub Exportexcel(ByVal filename As String)
+    Sub LoadExcel(ByVal filename As String)
         Try
 
             If 1 = 1 Then
@@ -295,7 +296,7 @@ Public Class form1
 #End Region
 #Region "程序关闭"
     Private Sub form1_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        DevExpressData.DBOperate("delete from Dismantle")
+        SQLiteData.DBOperate("delete from Dismantle")
     End Sub
 #End Region
 #Region "进度条"
@@ -325,7 +326,7 @@ Public Class form1
             BarButtonItem5.Enabled = True
             BarButtonItem4.Enabled = False
             ' Reloads the spreadsheet because the split overwrote OldCMData rows with leftovers.
-            Exportexcel(Exportfile)
+            LoadExcel(ExcelFile)
         End If
     End Sub
     Private rowIndex As Integer
@@ -348,28 +349,28 @@ Public Class form1
         Try
             For i As Integer = 0 To OldCMData.Rows.Count - 1
                 Residue(i)
-                If k <> Int(OldCMData.Rows(i).Item(20).ToString) Then
+                If flooredPairs <> Int(OldCMData.Rows(i).Item(20).ToString) Then
                     ' Each False pass stores one batch and replaces the row with its leftovers and
                     ' new carton count. It then checks whether the leftovers now split evenly.
-                    Do Until Residue2(i, k)
+                    Do Until Residue2(i, flooredPairs)
                         For j As Integer = 0 To FeatureCodeData.Rows.Count - 1
 
                             OldCMData.Rows(i).Item(j + 4) = FeatureCodeData.Rows(j).Item("Remainder")
                             OldCMData.Rows(i).Item(21) = FeatureCodeData.Rows(j).Item("Pieces")
 
                         Next
-                        loadGridView2()
+                        SaveBatch()
                         Residue(i)
-                        If k = Int(OldCMData.Rows(i).Item(20)) Then Exit Do
+                        If flooredPairs = Int(OldCMData.Rows(i).Item(20)) Then Exit Do
                     Loop
 
                 End If
                 ' In the even split, each size is its quantity divided by the carton count in
                 ' column 21.
-                If k = Int(OldCMData.Rows(i).Item(20).ToString) Then
+                If flooredPairs = Int(OldCMData.Rows(i).Item(20).ToString) Then
 
-                    DevExpressData.DBOperate("insert Into Dismantle(Client,Category,Sample,Modify,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Original,Remark)values('" & SqlValue(OldCMData.Rows(i).Item(0).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(1).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(2).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(3).ToString) & "','" & IIf(OldCMData.Rows(i).Item(4).ToString Is "", 0, Val(OldCMData.Rows(i).Item(4).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(5).ToString Is "", 0, Val(OldCMData.Rows(i).Item(5).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(6).ToString Is "", 0, Val(OldCMData.Rows(i).Item(6).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(7).ToString Is "", 0, Val(OldCMData.Rows(i).Item(7).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(8).ToString Is "", 0, Val(OldCMData.Rows(i).Item(8).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(9).ToString Is "", 0, Val(OldCMData.Rows(i).Item(9).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(10).ToString Is "", 0, Val(OldCMData.Rows(i).Item(10).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(11).ToString Is "", 0, Val(OldCMData.Rows(i).Item(11).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(12).ToString Is "", 0, Val(OldCMData.Rows(i).Item(12).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(13).ToString Is "", 0, Val(OldCMData.Rows(i).Item(13).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(14).ToString Is "", 0, Val(OldCMData.Rows(i).Item(14).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(15).ToString Is "", 0, Val(OldCMData.Rows(i).Item(15).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(16).ToString Is "", 0, Val(OldCMData.Rows(i).Item(16).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(17).ToString Is "", 0, Val(OldCMData.Rows(i).Item(17).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(18).ToString Is "", 0, Val(OldCMData.Rows(i).Item(18).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(19).ToString Is "", 0, Val(OldCMData.Rows(i).Item(19).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(20).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(23).ToString) & "') ")
-                    loadGridView2()
+                    SQLiteData.DBOperate("insert Into Dismantle(Client,Category,Sample,Modify,m33,m34,m35,m36,m37,m38,m39,m40,m41,m42,m43,m44,m45,m46,m47,m48,number,Original,Remark)values('" & SqlValue(OldCMData.Rows(i).Item(0).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(1).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(2).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(3).ToString) & "','" & IIf(OldCMData.Rows(i).Item(4).ToString Is "", 0, Val(OldCMData.Rows(i).Item(4).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(5).ToString Is "", 0, Val(OldCMData.Rows(i).Item(5).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(6).ToString Is "", 0, Val(OldCMData.Rows(i).Item(6).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(7).ToString Is "", 0, Val(OldCMData.Rows(i).Item(7).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(8).ToString Is "", 0, Val(OldCMData.Rows(i).Item(8).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(9).ToString Is "", 0, Val(OldCMData.Rows(i).Item(9).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(10).ToString Is "", 0, Val(OldCMData.Rows(i).Item(10).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(11).ToString Is "", 0, Val(OldCMData.Rows(i).Item(11).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(12).ToString Is "", 0, Val(OldCMData.Rows(i).Item(12).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(13).ToString Is "", 0, Val(OldCMData.Rows(i).Item(13).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(14).ToString Is "", 0, Val(OldCMData.Rows(i).Item(14).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(15).ToString Is "", 0, Val(OldCMData.Rows(i).Item(15).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(16).ToString Is "", 0, Val(OldCMData.Rows(i).Item(16).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(17).ToString Is "", 0, Val(OldCMData.Rows(i).Item(17).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(18).ToString Is "", 0, Val(OldCMData.Rows(i).Item(18).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & IIf(OldCMData.Rows(i).Item(19).ToString Is "", 0, Val(OldCMData.Rows(i).Item(19).ToString) / OldCMData.Rows(i).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(21).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(20).ToString) & "','" & SqlValue(OldCMData.Rows(i).Item(23).ToString) & "') ")
+                    SaveBatch()
                 End If
                 ' Integer percent, so 3 rows report 33, 67 and 100.
                 BgWorker.ReportProgress(((i + 1) * 100) / rowMax)
@@ -388,7 +389,7 @@ Public Class form1
         BgWorker.WorkerReportsProgress = True
         BgWorker.WorkerSupportsCancellation = True
 
-        DevExpressData.DBConnection()
+        SQLiteData.DBConnection()
         FeatureCodeData.Columns.Add("id")
         ' id links the sorted copy back to the live rows in Residue2 and is also written to
         ' FeatureCode.
@@ -413,8 +414,8 @@ Public Class form1
         FeatureCodeData.Columns.Add("Remark")
         FeatureCodeData.Columns.Add("DecimalValue", Type.GetType("System.Decimal"))
 
-        DevExpressData.DBOperate("delete from Dismantle")
-        DevExpressData.DBOperate("delete from FeatureCode")
+        SQLiteData.DBOperate("delete from Dismantle")
+        SQLiteData.DBOperate("delete from FeatureCode")
         FeatureCodeData.Rows.Clear()
         gridView1.OptionsBehavior.Editable = False
     End Sub
@@ -435,7 +436,7 @@ Public Class form1
             excelOptions.ExportMode = XlsExportMode.SingleFile
             excelOptions.TextExportMode = TextExportMode.Text
             excelOptions.SheetName = "配码拆箱明细"
-            gridControl1.ExportToXls(strPath, excelOptions)
+            GridControl1.ExportToXls(strPath, excelOptions)
         Else
             Exit Sub
         End If

@@ -6,7 +6,7 @@ Public Class ImportTests
         Dim sheet = Ui.Workbook(".xlsx", Ui.Packing(6, 5, 7, 13, 10), Ui.Packing(3, 10, 10, 20), Ui.Packing(4, 11, 17, 27))
         Ui.Run(
             Sub(ui)
-                ui.Form.Exportexcel(sheet)
+                ui.Form.LoadExcel(sheet)
                 Application.DoEvents()
                 Dim top = ui.Grid("gridControl")
                 Assert.Equal(3, ui.Part(Of DevExpress.XtraGrid.Views.Grid.GridView)("gridView1").RowCount)
