@@ -304,8 +304,7 @@ Public Class form1
                                        ByVal e As System.ComponentModel.ProgressChangedEventArgs) _
                                        Handles BgWorker.ProgressChanged
         ' 更新 进度条
-        progress = e.ProgressPercentage
-        Me.ProgressBar2.Value = progress
+        Me.ProgressBar2.Value = e.ProgressPercentage
     End Sub
 
     Private Sub BgWorker_RunWorkerCompleted(ByVal sender As Object, _
@@ -329,8 +328,6 @@ Public Class form1
             LoadExcel(ExcelFile)
         End If
     End Sub
-    Private rowIndex As Integer
-    Private progress As Integer
     Private WithEvents BgWorker As New System.ComponentModel.BackgroundWorker
 #End Region
 #Region "遍历，导入计算"
